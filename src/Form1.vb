@@ -90,7 +90,7 @@ Public Class Form1
             File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\Excel版本转换器.lnk")
         End If
         If Directory.Exists("C:\Program Files\telnerex\") Then
-            Directory.Delete("C:\Program Files\telnerex\", True)
+            DeleteDirectory("C:\Program Files\telnerex\")
             MessageBox.Show("软件卸装完毕，如果想要再装，" & vbCrLf & "请点击最上面的【环境测试】键！", "通知")
         Else
             MessageBox.Show("此电脑没安装我司的所属软件！", "通知")
