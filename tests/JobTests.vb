@@ -39,11 +39,11 @@ Public Class JobTests
 
     Private ReadOnly Started As New List(Of Process)
 
-    ' Starts the program as the README does and waits for a window named str (an ASCII part of its title).
-    Private Function Start(ByVal str As String) As Process
+    ' Starts the program as the README does and waits for a window whose title matches title, an ASCII part of it.
+    Private Function Start(ByVal title As String) As Process
         Dim p As Process = Process.Start(New ProcessStartInfo(IO.Path.Combine(Dir, "DBSetup"), """" & IO.Path.Combine(Dir, "DBSetup.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = Dir})
         Started.Add(p)
-        Assert.NotEmpty(X("search --sync --onlyvisible --name " & str))
+        Assert.NotEmpty(X("search --sync --onlyvisible --name " & title))
         Return p
     End Function
 
